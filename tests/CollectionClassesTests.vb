@@ -58,29 +58,18 @@ Public Class CollectionClassesTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub StackListsAndRemovesTheLastAddedFirst()
-        Using frm = Open("Stack")
+    <Theory>
+    <InlineData("Stack", "Bob", "Ann", "Stack in empty.")>
+    <InlineData("Queue", "Ann", "Bob", "Queue in empty.")>
+    Public Sub StackAndQueueListInTheOrderTheyRemove(ByVal strType As String, ByVal strNext As String, ByVal strLast As String, ByVal strEmpty As String)
+        Using frm = Open(strType)
             Click(frm, "btnAddItem", "Ann")
             Click(frm, "btnAddItem", "Bob")
-            Assert.Equal({"Bob", "Ann"}, Listed(frm))
+            Assert.Equal({strNext, strLast}, Listed(frm))
             Click(frm, "btnRemoveItem")
-            Assert.Equal({"Ann"}, Listed(frm))
+            Assert.Equal({strLast}, Listed(frm))
             Click(frm, "btnRemoveItem")
-            Assert.Equal({"Stack in empty."}, Click(frm, "btnRemoveItem"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub QueueListsAndRemovesTheFirstAddedFirst()
-        Using frm = Open("Queue")
-            Click(frm, "btnAddItem", "Ann")
-            Click(frm, "btnAddItem", "Bob")
-            Assert.Equal({"Ann", "Bob"}, Listed(frm))
-            Click(frm, "btnRemoveItem")
-            Assert.Equal({"Bob"}, Listed(frm))
-            Click(frm, "btnRemoveItem")
-            Assert.Equal({"Queue in empty."}, Click(frm, "btnRemoveItem"))
+            Assert.Equal({strEmpty}, Click(frm, "btnRemoveItem"))
         End Using
     End Sub
 

@@ -24,7 +24,7 @@ Public Class frmCollectionClasses
     Private mstrListType As String
     Private mintIndex As Int32
     ' create variables to hold the data structures
-    Private mstkExtra As System.Collections.Stack
+    Private mstkExtra As New System.Collections.Stack
 
     Private Sub frmCollectionClasses_Load _
         (ByVal sender As System.Object, _

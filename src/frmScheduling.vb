@@ -26,8 +26,11 @@ Partial Public Class frmScheduling
         Dim ldecJob As Decimal
 
         lblnFound = False
-        ' Empty or non-numeric text makes Decimal.Parse throw.
-        ldecProcessTime = Decimal.Parse(txtProcessingTime.Text)
+        ' Empty or non-numeric text is refused, and no job is added.
+        If Not Decimal.TryParse(txtProcessingTime.Text, ldecProcessTime) Then
+            MessageBox.Show("You must enter a numeric processing time.", "Invalid Processing Time")
+            Exit Sub
+        End If
 
         If mstkJobs.Count = 0 Then
             'if first job is being added, push it onto the job stack

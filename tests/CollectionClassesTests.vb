@@ -76,6 +76,8 @@ Public Class CollectionClassesTests
     <Fact>
     Public Sub ExtraStackPopsTheLastPushedFirst()
         Using frm = Open(Nothing)
+            Assert.Empty(Click(frm, "btnPop"))
+            Click(frm, "btnPush", "Zed")
             Click(frm, "btnCreate")
             Click(frm, "btnPush", "Ann")
             Click(frm, "btnPush", "Bob")

@@ -31,8 +31,11 @@ Module FormDriver
                 Next
             End Sub
         tmrAnswer.Start()
-        DirectCast(frm.Controls(buttonName), Button).PerformClick()
-        tmrAnswer.Dispose()
+        Try
+            DirectCast(frm.Controls(buttonName), Button).PerformClick()
+        Finally
+            tmrAnswer.Dispose()
+        End Try
         Assert.Empty(answers)
         Return said
     End Function

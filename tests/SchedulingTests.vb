@@ -9,6 +9,7 @@ Public Class SchedulingTests
                 txtTime.Text = strTime
                 Click(frm, "btnAddJob")
             Next
+            Assert.Equal({"You must enter a numeric processing time."}, Click(frm, "btnAddJob"))
             Assert.Equal({"2"}, Click(frm, "btnDispatch"))
             Assert.Equal("2", frm.Controls("lblTime").Text)
             Assert.False(frm.Controls("btnAddJob").Enabled)

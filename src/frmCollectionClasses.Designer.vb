@@ -14,7 +14,7 @@ Partial Class frmCollectionClasses
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents cboCollectionType As System.Windows.Forms.Label
+    Friend WithEvents lblCollectionType As System.Windows.Forms.Label
     Friend WithEvents lstCollection As System.Windows.Forms.ListBox
     Friend WithEvents btnAddItem As System.Windows.Forms.Button
     Friend WithEvents btnRemoveItem As System.Windows.Forms.Button
@@ -27,7 +27,7 @@ Partial Class frmCollectionClasses
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.cboColType = New System.Windows.Forms.ComboBox()
-        Me.cboCollectionType = New System.Windows.Forms.Label()
+        Me.lblCollectionType = New System.Windows.Forms.Label()
         Me.lstCollection = New System.Windows.Forms.ListBox()
         Me.btnAddItem = New System.Windows.Forms.Button()
         Me.btnRemoveItem = New System.Windows.Forms.Button()
@@ -44,14 +44,14 @@ Partial Class frmCollectionClasses
         Me.cboColType.Size = New System.Drawing.Size(121, 21)
         Me.cboColType.TabIndex = 0
         '
-        'cboCollectionType
+        'lblCollectionType
         '
-        Me.cboCollectionType.Location = New System.Drawing.Point(24, 24)
-        Me.cboCollectionType.Name = "cboCollectionType"
-        Me.cboCollectionType.Size = New System.Drawing.Size(88, 24)
-        Me.cboCollectionType.TabIndex = 1
-        Me.cboCollectionType.Text = "Collection t&ype:"
-        Me.cboCollectionType.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblCollectionType.Location = New System.Drawing.Point(24, 24)
+        Me.lblCollectionType.Name = "lblCollectionType"
+        Me.lblCollectionType.Size = New System.Drawing.Size(88, 24)
+        Me.lblCollectionType.TabIndex = 1
+        Me.lblCollectionType.Text = "Collection t&ype:"
+        Me.lblCollectionType.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'lstCollection
         '
@@ -110,7 +110,7 @@ Partial Class frmCollectionClasses
         Me.Controls.Add(Me.btnRemoveItem)
         Me.Controls.Add(Me.btnAddItem)
         Me.Controls.Add(Me.lstCollection)
-        Me.Controls.Add(Me.cboCollectionType)
+        Me.Controls.Add(Me.lblCollectionType)
         Me.Controls.Add(Me.cboColType)
         Me.Name = "frmCollectionClasses"
         Me.Text = "Collection Class Examples"

@@ -13,7 +13,7 @@ Public Class frmCollectionClasses
     '**********************************************************************
     ' Variables
     '
-    Private mstrList As System.Collections.SortedList
+    Private msrtList As System.Collections.SortedList
     Private mhshTable As System.Collections.Hashtable
     Private mstkList As System.Collections.Stack
     Private mqueList As System.Collections.Queue
@@ -62,7 +62,7 @@ Public Class frmCollectionClasses
                 mstrListType = cboColType.SelectedItem
 
             Case "Sorted List"
-                mstrList = New System.Collections.SortedList
+                msrtList = New System.Collections.SortedList
                 mstrListType = cboColType.SelectedItem
 
             Case "Stack"
@@ -95,12 +95,12 @@ Public Class frmCollectionClasses
                     ' below and leave the list unchanged.
                     strKey = strItem.Substring(0, 4)
                     ' the index key is what we use to add n item to a Sorted List
-                    mstrList.Add(strKey, strItem)
+                    msrtList.Add(strKey, strItem)
                     ' then empty the listbox, get the new list and fill the listbox
                     lstCollection.Items.Clear()
                     ' SortedList.Values comes back in key order, so the names are listed by their
                     ' first four characters, not in the order they were added.
-                    For Each strItem In mstrList.Values
+                    For Each strItem In msrtList.Values
                         lstCollection.Items.Add(strItem)
                     Next
                 Catch err As Exception
@@ -181,12 +181,12 @@ Public Class frmCollectionClasses
                     ' ones failed to add.
                     strKey = strItem.Substring(0, 4)
                     ' remove item from array
-                    mstrList.Remove(strKey)
+                    msrtList.Remove(strKey)
                     ' then empty the listbox, get the new list and fill the listbox
                     lstCollection.Items.Clear()
 
 
-                    For Each strItem In mstrList.Values
+                    For Each strItem In msrtList.Values
 
                         lstCollection.Items.Add(strItem)
 

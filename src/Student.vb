@@ -39,14 +39,14 @@ Public Class Student
         End Get
     End Property
 
-    Public Sub New(ByVal mstrName As String, _
-                   ByVal mintTest1 As Integer, _
-                   ByVal mintTest2 As Integer)
+    Public Sub New(ByVal strName As String, _
+                   ByVal intTest1 As Integer, _
+                   ByVal intTest2 As Integer)
         'sets property values at instantiation of object
 
-        Name = mstrName
-        Test1 = mintTest1
-        Test2 = mintTest2
+        Name = strName
+        Test1 = intTest1
+        Test2 = intTest2
         ' Average is computed once here, so later changes to Test1 or Test2 do not update it.
         ' Integer division by 2 keeps halves, e.g. 85 and 90 give 87.5.
         mdecAverage = (Test1 + Test2) / 2

@@ -81,7 +81,6 @@ Public Class frmCollectionClasses
         ' Add a new item to the list.
         Dim strItem As String
         Dim strKey As String
-        Dim i As Integer
 
         ' which list type is selected?
         Select Case mstrListType
@@ -116,8 +115,7 @@ Public Class frmCollectionClasses
                     ' The same string gives the same hash code within a run, which lets the remove
                     ' handler rebuild this key from the displayed name. Adding the same name
                     ' twice, or two names whose hash codes match, throws on Add.
-                    i = strItem.GetHashCode
-                    strKey = i.ToString
+                    strKey = strItem.GetHashCode.ToString
 
                     mhshTable.Add(strKey, strItem)
                     ' then empty the listbox, get the new list and fill the listbox
@@ -169,7 +167,6 @@ Public Class frmCollectionClasses
          Handles btnRemoveItem.Click
         Dim strItem As String
         Dim strKey As String
-        Dim i As Integer
         ' which list type is selected?
         Select Case mstrListType
             Case "Sorted List"
@@ -204,10 +201,9 @@ Public Class frmCollectionClasses
                     ' get the complete name from the listbox
                     strItem = lstCollection.SelectedItem.ToString
                     'determine the key
-                    i = strItem.GetHashCode
                     ' The key is recomputed from the displayed text, the same way the add handler
                     ' built it.
-                    strKey = i.ToString
+                    strKey = strItem.GetHashCode.ToString
                     ' remove item from array
                     mhshTable.Remove(strKey)
                     ' then empty the listbox, get the new list and fill the listbox

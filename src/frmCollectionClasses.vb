@@ -303,8 +303,8 @@ Public Class frmCollectionClasses
         ' check to make sure something is on the stack before attempting
         ' remove so you don't cause an error
         If mstkExtra.Count Then
-            ' pop item from the stack; convert to a string
-            strItem = CType(mstkExtra.Pop(), String)
+            ' pop item from the stack
+            strItem = mstkExtra.Pop()
             MessageBox.Show(strItem)
         End If
 
